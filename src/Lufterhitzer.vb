@@ -989,7 +989,7 @@ DatenOK:
 			Next ' Gerätetyp ausgewählt ------------------------------------------------
 		End If
 		If cbTyp.Text = "Alle" Or cbTyp.Text = "WT(TVJ/TVT/EN)" Then
-			For T1 = 0 To UBound(WT_TVJ) - 1
+			For T1 = 0 To UBound(WT_TVJ)
 				GeschW = CSng(VolumenstromL_Soll / 3600 / WT_TVJ(T1).Flaeche) ' So als ob alle Anschlußbohrungen durchströmt
 				If GeschW <= 6 And GeschW >= 0.45 Then
 					DruckVer_L = CSng(GeschW ^ WT_TVJ(T1).C_Luft_Exponent * WT_TVJ(T1).C_Luft * 1.2 / 2)
