@@ -1104,7 +1104,7 @@ DatenOK:
 	''' Shared handler for all input boxes. It checks the typed text, then reruns the search and
 	''' refills the list only if some input differs from the last run.
 	''' </summary>
-	Private Sub Textaenderung(ByVal NeuerText As String)
+	Private Sub Textaenderung(ByRef NeuerText As String)
 		' Text changes while the form is hidden, such as designer defaults and Load-time settings,
 		' do nothing; Load runs the first search itself.
 		If Me.Visible = False Then Exit Sub

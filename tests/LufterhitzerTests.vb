@@ -160,6 +160,11 @@ Public Class LufterhitzerTests
 		Uhr.Dispose()
 		Assert.NotNull(Meldung)
 		Assert.Equal(Vorher, Zeilen())
+		' The rejected character is taken out of the box, so a later search reads 1000 m³/h.
+		Assert.Equal("1000", Ctl("txtVolumenstrom").Text)
+		Ctl("txtVorgabenDruckverlust").Text = "160"
+		Assert.NotEmpty(Zeilen())
+		Assert.DoesNotContain(Zeilen(), Function(z) z.StartsWith("WT" & Chr(9) & "160/"))
 	End Sub
 
 	<Fact>
