@@ -605,8 +605,8 @@ Public Class Lufterhitzer
 
 		Stelle += 1
 		WT_TVJ(Stelle).Typ = "WT"
-		WT_TVJ(Stelle).Breite = 400
-		WT_TVJ(Stelle).Hoehe = 250
+		WT_TVJ(Stelle).Breite = 900
+		WT_TVJ(Stelle).Hoehe = 300
 
 		WT_TVJ(Stelle).Groesse = CInt(WT_TVJ(Stelle).Breite) & "x" & CInt(WT_TVJ(Stelle).Hoehe)
 		WT_TVJ(Stelle).Flaeche = WT_TVJ(Stelle).Breite / 1000 * WT_TVJ(Stelle).Hoehe / 1000
@@ -904,30 +904,31 @@ Public Class Lufterhitzer
 DatenOK:
 			Exit Sub
 		End If
-		' The pressure box holds at most 3 characters, so CShort cannot overflow. The conversions
-		' parse with the current culture, which matches the digits-and-comma input filter.
-		VolumenstromL_Soll = CLng(txtVolumenstrom.Text)
+		' The pressure box holds at most 3 characters, so CShort cannot overflow. Val reads the comma
+		' of the digits-and-comma input filter as the decimal point under every culture, and a box
+		' holding only commas as 0.
+		VolumenstromL_Soll = CLng(Val(Replace(txtVolumenstrom.Text, ",", ".")))
 		' DiffTemperatur_W is filled from the capacity box and holds the kW target. A value of 0
 		' makes the air outlet temperature the target instead.
-		DiffTemperatur_W = CSng(txtVorgabenLeistung.Text)
-		DruckVerlustLuft_Soll = CShort(txtVorgabenDruckverlust.Text)
-		If CSng(txtTempWasserEin.Text) < CSng(txtTempWasserAus.Text) Then
+		DiffTemperatur_W = CSng(Val(Replace(txtVorgabenLeistung.Text, ",", ".")))
+		DruckVerlustLuft_Soll = CShort(Val(Replace(txtVorgabenDruckverlust.Text, ",", ".")))
+		If CSng(Val(Replace(txtTempWasserEin.Text, ",", "."))) < CSng(Val(Replace(txtTempWasserAus.Text, ",", "."))) Then
 			Exit Sub
 		End If
 		' The air outlet box is hidden when a capacity is given. The rise is then set to 1 only to
 		' pass the sign checks below, and the kW-derived rise replaces it in the capacity branch.
 		If txtTempLuftAus.Visible = True Then
-			If CSng(txtTempLuftEin.Text) > CSng(txtTempLuftAus.Text) Then
+			If CSng(Val(Replace(txtTempLuftEin.Text, ",", "."))) > CSng(Val(Replace(txtTempLuftAus.Text, ",", "."))) Then
 				Exit Sub
 			End If
-			DiffTemperatur_L = CSng(txtTempLuftAus.Text) - CSng(txtTempLuftEin.Text)
+			DiffTemperatur_L = CSng(Val(Replace(txtTempLuftAus.Text, ",", "."))) - CSng(Val(Replace(txtTempLuftEin.Text, ",", ".")))
 		Else
 			DiffTemperatur_L = 1
 		End If
 		' Heizleistung ist durch Volumenstrom durch C-Wert vorgegeben
 		' Temperatur, Druckverlust beim Gerät vorgegeben
 		' gesucht ist also die Temperaturdifferenz
-		Dim temp_W As Single = CSng(txtTempWasserEin.Text) - CSng(txtTempWasserAus.Text)
+		Dim temp_W As Single = CSng(Val(Replace(txtTempWasserEin.Text, ",", "."))) - CSng(Val(Replace(txtTempWasserAus.Text, ",", ".")))
 		' Only a positive air rise with a positive water drop gets through. Equal temperatures on
 		' either side end the search.
 		If DiffTemperatur_L > 0 And temp_W < 0 Then Exit Sub
@@ -935,7 +936,7 @@ DatenOK:
 		If DiffTemperatur_L = 0 Or temp_W = 0 Then Exit Sub
 		If DiffTemperatur_L > 0 Then
 			' Both air temperatures must stay below the water return temperature.
-			If Val(txtTempLuftAus.Text) < Val(txtTempWasserAus.Text) And Val(txtTempLuftEin.Text) < Val(txtTempWasserAus.Text) Then
+			If Val(Replace(txtTempLuftAus.Text, ",", ".")) < Val(Replace(txtTempWasserAus.Text, ",", ".")) And Val(Replace(txtTempLuftEin.Text, ",", ".")) < Val(Replace(txtTempWasserAus.Text, ",", ".")) Then
 			Else
 				Exit Sub
 			End If
@@ -968,7 +969,7 @@ DatenOK:
 						If DiffTemperatur_W = 0 Then ' wenn KW Vorgabe = 0
 							' Temperatur am Ausgang weil mit Leistung=0 ist ein Rechnen unmöglich, deshalb Temp. gegeben und KW gesucht
 							' Temperatur am Ausgang einsetzen. Sonst liegt die Leistung wegen variabler Temperatur-Differenz nicht richtig auf Vorgabe
-							GeraetSammeln(WT_TVZ(T1), VolumenstromL_Ist, VolumenstromW, DruckVer_W, DruckVer_L, CSng(txtTempLuftAus.Text))
+							GeraetSammeln(WT_TVZ(T1), VolumenstromL_Ist, VolumenstromW, DruckVer_W, DruckVer_L, CSng(Val(Replace(txtTempLuftAus.Text, ",", "."))))
 						Else
 							' Converts the kW target into an air temperature rise in K, which then
 							' takes the place of DiffTemperatur_L in the water flow formula: 3 kW
@@ -978,10 +979,10 @@ DatenOK:
 							DruckVer_W = CSng(WT_TVZ(T1).C_Wasser * VolumenstromW ^ 1.887 / 100000)
 							' A size is only listed when the water return stays above the
 							' resulting air outlet temperature.
-							If CDbl(txtTempWasserAus.Text) > CSng(txtTempLuftEin.Text) + Leistung Then
+							If CDbl(Val(Replace(txtTempWasserAus.Text, ",", "."))) > CSng(Val(Replace(txtTempLuftEin.Text, ",", "."))) + Leistung Then
 								' The capacity reported is the requested kW for every size; only
 								' water flow, losses and outlet temperature differ between sizes.
-								GeraetSammeln(WT_TVZ(T1), DiffTemperatur_W, VolumenstromW, DruckVer_W, DruckVer_L, CSng(txtTempLuftEin.Text) + Leistung)
+								GeraetSammeln(WT_TVZ(T1), DiffTemperatur_W, VolumenstromW, DruckVer_W, DruckVer_L, CSng(Val(Replace(txtTempLuftEin.Text, ",", "."))) + Leistung)
 							End If
 						End If ' Bei Vorgabe eines Wertes =0
 					End If ' Druckverlust Luft
@@ -1003,13 +1004,13 @@ DatenOK:
 						If DiffTemperatur_W = 0 Then ' wenn KW Vorgabe = 0
 							' Temperatur am Ausgang weil mit Leistung=0 ist ein Rechnen unmöglich, deshalb Temp. gegeben und KW gesucht
 							' Temperatur am Ausgang einsetzen. Sonst liegt die Leistung wegen variabler Temperatur-Differenz nicht richtig auf Vorgabe
-							GeraetSammeln(WT_TVJ(T1), VolumenstromL_Ist, VolumenstromW, DruckVer_W, DruckVer_L, CSng(txtTempLuftAus.Text))
+							GeraetSammeln(WT_TVJ(T1), VolumenstromL_Ist, VolumenstromW, DruckVer_W, DruckVer_L, CSng(Val(Replace(txtTempLuftAus.Text, ",", "."))))
 						Else
-							Leistung = CSng(CSng(txtVorgabenLeistung.Text) * 3600 / VolumenstromL_Soll / 1.2)
+							Leistung = CSng(CSng(Val(Replace(txtVorgabenLeistung.Text, ",", "."))) * 3600 / VolumenstromL_Soll / 1.2)
 							VolumenstromW = CSng(VolumenstromL_Soll * Leistung * 1.08 / temp_W / 3.6 / 1.032)		'Dichte Wasser
 							DruckVer_W = CSng(WT_TVJ(T1).C_Wasser * VolumenstromW ^ 1.85 / 100000)
-							If CDbl(txtTempWasserAus.Text) > CSng(txtTempLuftEin.Text) + Leistung Then
-								GeraetSammeln(WT_TVJ(T1), DiffTemperatur_W, VolumenstromW, DruckVer_W, DruckVer_L, CSng(txtTempLuftEin.Text) + Leistung)
+							If CDbl(Val(Replace(txtTempWasserAus.Text, ",", "."))) > CSng(Val(Replace(txtTempLuftEin.Text, ",", "."))) + Leistung Then
+								GeraetSammeln(WT_TVJ(T1), DiffTemperatur_W, VolumenstromW, DruckVer_W, DruckVer_L, CSng(Val(Replace(txtTempLuftEin.Text, ",", "."))) + Leistung)
 							End If
 						End If ' Bei Vorgabe eines Wertes =0
 					End If ' Druckverlust Luft
@@ -1034,13 +1035,13 @@ DatenOK:
 						If DiffTemperatur_W = 0 Then ' wenn KW Vorgabe = 0
 							' Temperatur am Ausgang weil mit Leistung=0 ist ein Rechnen unmöglich, deshalb Temp. gegeben und KW gesucht
 							' Temperatur am Ausgang einsetzen. Sonst liegt die Leistung wegen variabler Temperatur-Differenz nicht richtig auf Vorgabe
-							GeraetSammeln(WL(T1), VolumenstromL_Ist, VolumenstromW, DruckVer_W, DruckVer_L, CSng(txtTempLuftAus.Text))
+							GeraetSammeln(WL(T1), VolumenstromL_Ist, VolumenstromW, DruckVer_W, DruckVer_L, CSng(Val(Replace(txtTempLuftAus.Text, ",", "."))))
 						Else
-							Leistung = CSng(CSng(txtVorgabenLeistung.Text) * 3600 / VolumenstromL_Soll / 1.2)
+							Leistung = CSng(CSng(Val(Replace(txtVorgabenLeistung.Text, ",", "."))) * 3600 / VolumenstromL_Soll / 1.2)
 							VolumenstromW = CSng(VolumenstromL_Soll * Leistung * 1.08 / temp_W / 3.6 / 1.032)		'Dichte Wasser
 							DruckVer_W = CSng(VolumenstromW ^ WL(T1).C_Wasser_Exponent / WL(T1).C_Wasser)
-							If CDbl(txtTempWasserAus.Text) > CSng(txtTempLuftEin.Text) + Leistung Then
-								GeraetSammeln(WL(T1), DiffTemperatur_W, VolumenstromW, DruckVer_W, DruckVer_L, CSng(txtTempLuftEin.Text) + Leistung)
+							If CDbl(Val(Replace(txtTempWasserAus.Text, ",", "."))) > CSng(Val(Replace(txtTempLuftEin.Text, ",", "."))) + Leistung Then
+								GeraetSammeln(WL(T1), DiffTemperatur_W, VolumenstromW, DruckVer_W, DruckVer_L, CSng(Val(Replace(txtTempLuftEin.Text, ",", "."))) + Leistung)
 							End If
 						End If ' Bei Vorgabe eines Wertes =0
 					End If ' Druckverlust Luft
@@ -1073,7 +1074,7 @@ DatenOK:
 							' mass flow goes and the phase count where the water pressure loss
 							' goes, so fields 4 and 5 of an EL record are V and phases.
 							GeraetSammeln(EL(T1), VolumenstromL_Ist, EL(T1).Spannung, EL(T1).Phasen, DruckVer_L,
-							 CSng(Leistung + CDbl(txtTempLuftEin.Text)))
+							 CSng(Leistung + CDbl(Val(Replace(txtTempLuftEin.Text, ",", ".")))))
 						End If
 					End If ' Druckverlust Luft
 				End If ' Geschwindigkeit der Luft, Tabelle kleine Messbohrung
@@ -1129,7 +1130,7 @@ DatenOK:
 			If txtVorgabenLeistung.Text = "" Then
 				txtTempLuftAus.Visible = True
 			Else
-				If Val(txtVorgabenLeistung.Text) = 0 Then
+				If Val(Replace(txtVorgabenLeistung.Text, ",", ".")) = 0 Then
 					txtTempLuftAus.Visible = True
 				Else
 					txtTempLuftAus.Visible = False
@@ -1278,7 +1279,7 @@ DatenOK:
 					lblTempWasserAus.Visible = True
 					txtTempWasserEin.Visible = True
 					lblTempWasserEin.Visible = True
-					If CDbl(txtVorgabenLeistung.Text) > 0 Then
+					If CDbl(Val(Replace(txtVorgabenLeistung.Text, ",", "."))) > 0 Then
 						txtTempLuftAus.Visible = False
 					Else
 						txtTempLuftAus.Visible = True

@@ -95,6 +95,23 @@ Public Class LufterhitzerTests
 	End Sub
 
 	<Fact>
+	Public Sub Capacity_ReadsDecimalCommaUnderEnglishCulture()
+		Starten("en-US")
+		' 2,5 kW at 1000 m³/h is a 7.5 K rise, not 25 kW with the comma read as a group separator.
+		Ctl("txtVorgabenLeistung").Text = "2,5"
+		Assert.Equal({"2.5", "17.5"}, {Zeilen()(1).Split(Chr(9))(2), Zeilen()(1).Split(Chr(9))(6)})
+	End Sub
+
+	<Fact>
+	Public Sub Capacity_LoneCommaReadsAsZero()
+		Starten()
+		Dim Vorher = Zeilen()
+		Ctl("txtVorgabenLeistung").Text = ","
+		Assert.True(Ctl("txtTempLuftAus").Visible)
+		Assert.Equal(Vorher, Zeilen())
+	End Sub
+
+	<Fact>
 	Public Sub Electric_CapsRiseAt24KAndFiltersByKw()
 		Starten()
 		Ctl("cbTyp").Text = "EL"
@@ -135,6 +152,7 @@ Public Class LufterhitzerTests
 
 	<Theory>
 	<InlineData("txtVolumenstrom", "")>
+	<InlineData("txtVolumenstrom", ",,")>
 	<InlineData("txtTempWasserEin", "30")>
 	<InlineData("txtTempLuftEin", "25")>
 	<InlineData("txtTempLuftAus", "45")>
@@ -188,6 +206,9 @@ Public Class LufterhitzerTests
 	Public Sub Tvj_ListsLargestSize()
 		Starten()
 		Ctl("cbTyp").Text = "WT(TVJ/TVT/EN)"
+		' Each size is listed once, 900x300 among them.
+		Assert.Equal(Groessen().Distinct(), Groessen())
+		Assert.Contains("900x300", Groessen())
 		Ctl("txtVolumenstrom").Text = "15000"
 		Ctl("txtVorgabenLeistung").Text = "3"
 		Assert.Equal({"1000x800", "1000x1000"}, Groessen())
