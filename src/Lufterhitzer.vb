@@ -904,31 +904,30 @@ Public Class Lufterhitzer
 DatenOK:
 			Exit Sub
 		End If
-		' The pressure box holds at most 3 characters, so CShort cannot overflow. Val reads the comma
-		' of the digits-and-comma input filter as the decimal point under every culture, and a box
-		' holding only commas as 0.
-		VolumenstromL_Soll = CLng(Val(Replace(txtVolumenstrom.Text, ",", ".")))
+		' The pressure box holds at most 3 characters, so CShort cannot overflow. Zahl reads the
+		' boxes under every culture.
+		VolumenstromL_Soll = CLng(Zahl(txtVolumenstrom.Text))
 		' DiffTemperatur_W is filled from the capacity box and holds the kW target. A value of 0
 		' makes the air outlet temperature the target instead.
-		DiffTemperatur_W = CSng(Val(Replace(txtVorgabenLeistung.Text, ",", ".")))
-		DruckVerlustLuft_Soll = CShort(Val(Replace(txtVorgabenDruckverlust.Text, ",", ".")))
-		If CSng(Val(Replace(txtTempWasserEin.Text, ",", "."))) < CSng(Val(Replace(txtTempWasserAus.Text, ",", "."))) Then
+		DiffTemperatur_W = CSng(Zahl(txtVorgabenLeistung.Text))
+		DruckVerlustLuft_Soll = CShort(Zahl(txtVorgabenDruckverlust.Text))
+		If CSng(Zahl(txtTempWasserEin.Text)) < CSng(Zahl(txtTempWasserAus.Text)) Then
 			Exit Sub
 		End If
 		' The air outlet box is hidden when a capacity is given. The rise is then set to 1 only to
 		' pass the sign checks below, and the kW-derived rise replaces it in the capacity branch.
 		If txtTempLuftAus.Visible = True Then
-			If CSng(Val(Replace(txtTempLuftEin.Text, ",", "."))) > CSng(Val(Replace(txtTempLuftAus.Text, ",", "."))) Then
+			If CSng(Zahl(txtTempLuftEin.Text)) > CSng(Zahl(txtTempLuftAus.Text)) Then
 				Exit Sub
 			End If
-			DiffTemperatur_L = CSng(Val(Replace(txtTempLuftAus.Text, ",", "."))) - CSng(Val(Replace(txtTempLuftEin.Text, ",", ".")))
+			DiffTemperatur_L = CSng(Zahl(txtTempLuftAus.Text)) - CSng(Zahl(txtTempLuftEin.Text))
 		Else
 			DiffTemperatur_L = 1
 		End If
 		' Heizleistung ist durch Volumenstrom durch C-Wert vorgegeben
 		' Temperatur, Druckverlust beim Gerät vorgegeben
 		' gesucht ist also die Temperaturdifferenz
-		Dim temp_W As Single = CSng(Val(Replace(txtTempWasserEin.Text, ",", "."))) - CSng(Val(Replace(txtTempWasserAus.Text, ",", ".")))
+		Dim temp_W As Single = CSng(Zahl(txtTempWasserEin.Text)) - CSng(Zahl(txtTempWasserAus.Text))
 		' Only a positive air rise with a positive water drop gets through. Equal temperatures on
 		' either side end the search.
 		If DiffTemperatur_L > 0 And temp_W < 0 Then Exit Sub
@@ -936,7 +935,7 @@ DatenOK:
 		If DiffTemperatur_L = 0 Or temp_W = 0 Then Exit Sub
 		If DiffTemperatur_L > 0 Then
 			' Both air temperatures must stay below the water return temperature.
-			If Val(Replace(txtTempLuftAus.Text, ",", ".")) < Val(Replace(txtTempWasserAus.Text, ",", ".")) And Val(Replace(txtTempLuftEin.Text, ",", ".")) < Val(Replace(txtTempWasserAus.Text, ",", ".")) Then
+			If Zahl(txtTempLuftAus.Text) < Zahl(txtTempWasserAus.Text) And Zahl(txtTempLuftEin.Text) < Zahl(txtTempWasserAus.Text) Then
 			Else
 				Exit Sub
 			End If
@@ -969,7 +968,7 @@ DatenOK:
 						If DiffTemperatur_W = 0 Then ' wenn KW Vorgabe = 0
 							' Temperatur am Ausgang weil mit Leistung=0 ist ein Rechnen unmöglich, deshalb Temp. gegeben und KW gesucht
 							' Temperatur am Ausgang einsetzen. Sonst liegt die Leistung wegen variabler Temperatur-Differenz nicht richtig auf Vorgabe
-							GeraetSammeln(WT_TVZ(T1), VolumenstromL_Ist, VolumenstromW, DruckVer_W, DruckVer_L, CSng(Val(Replace(txtTempLuftAus.Text, ",", "."))))
+							GeraetSammeln(WT_TVZ(T1), VolumenstromL_Ist, VolumenstromW, DruckVer_W, DruckVer_L, CSng(Zahl(txtTempLuftAus.Text)))
 						Else
 							' Converts the kW target into an air temperature rise in K, which then
 							' takes the place of DiffTemperatur_L in the water flow formula: 3 kW
@@ -979,10 +978,10 @@ DatenOK:
 							DruckVer_W = CSng(WT_TVZ(T1).C_Wasser * VolumenstromW ^ 1.887 / 100000)
 							' A size is only listed when the water return stays above the
 							' resulting air outlet temperature.
-							If CDbl(Val(Replace(txtTempWasserAus.Text, ",", "."))) > CSng(Val(Replace(txtTempLuftEin.Text, ",", "."))) + Leistung Then
+							If Zahl(txtTempWasserAus.Text) > CSng(Zahl(txtTempLuftEin.Text)) + Leistung Then
 								' The capacity reported is the requested kW for every size; only
 								' water flow, losses and outlet temperature differ between sizes.
-								GeraetSammeln(WT_TVZ(T1), DiffTemperatur_W, VolumenstromW, DruckVer_W, DruckVer_L, CSng(Val(Replace(txtTempLuftEin.Text, ",", "."))) + Leistung)
+								GeraetSammeln(WT_TVZ(T1), DiffTemperatur_W, VolumenstromW, DruckVer_W, DruckVer_L, CSng(Zahl(txtTempLuftEin.Text)) + Leistung)
 							End If
 						End If ' Bei Vorgabe eines Wertes =0
 					End If ' Druckverlust Luft
@@ -1004,13 +1003,13 @@ DatenOK:
 						If DiffTemperatur_W = 0 Then ' wenn KW Vorgabe = 0
 							' Temperatur am Ausgang weil mit Leistung=0 ist ein Rechnen unmöglich, deshalb Temp. gegeben und KW gesucht
 							' Temperatur am Ausgang einsetzen. Sonst liegt die Leistung wegen variabler Temperatur-Differenz nicht richtig auf Vorgabe
-							GeraetSammeln(WT_TVJ(T1), VolumenstromL_Ist, VolumenstromW, DruckVer_W, DruckVer_L, CSng(Val(Replace(txtTempLuftAus.Text, ",", "."))))
+							GeraetSammeln(WT_TVJ(T1), VolumenstromL_Ist, VolumenstromW, DruckVer_W, DruckVer_L, CSng(Zahl(txtTempLuftAus.Text)))
 						Else
-							Leistung = CSng(CSng(Val(Replace(txtVorgabenLeistung.Text, ",", "."))) * 3600 / VolumenstromL_Soll / 1.2)
+							Leistung = CSng(CSng(Zahl(txtVorgabenLeistung.Text)) * 3600 / VolumenstromL_Soll / 1.2)
 							VolumenstromW = CSng(VolumenstromL_Soll * Leistung * 1.08 / temp_W / 3.6 / 1.032)		'Dichte Wasser
 							DruckVer_W = CSng(WT_TVJ(T1).C_Wasser * VolumenstromW ^ 1.85 / 100000)
-							If CDbl(Val(Replace(txtTempWasserAus.Text, ",", "."))) > CSng(Val(Replace(txtTempLuftEin.Text, ",", "."))) + Leistung Then
-								GeraetSammeln(WT_TVJ(T1), DiffTemperatur_W, VolumenstromW, DruckVer_W, DruckVer_L, CSng(Val(Replace(txtTempLuftEin.Text, ",", "."))) + Leistung)
+							If Zahl(txtTempWasserAus.Text) > CSng(Zahl(txtTempLuftEin.Text)) + Leistung Then
+								GeraetSammeln(WT_TVJ(T1), DiffTemperatur_W, VolumenstromW, DruckVer_W, DruckVer_L, CSng(Zahl(txtTempLuftEin.Text)) + Leistung)
 							End If
 						End If ' Bei Vorgabe eines Wertes =0
 					End If ' Druckverlust Luft
@@ -1035,13 +1034,13 @@ DatenOK:
 						If DiffTemperatur_W = 0 Then ' wenn KW Vorgabe = 0
 							' Temperatur am Ausgang weil mit Leistung=0 ist ein Rechnen unmöglich, deshalb Temp. gegeben und KW gesucht
 							' Temperatur am Ausgang einsetzen. Sonst liegt die Leistung wegen variabler Temperatur-Differenz nicht richtig auf Vorgabe
-							GeraetSammeln(WL(T1), VolumenstromL_Ist, VolumenstromW, DruckVer_W, DruckVer_L, CSng(Val(Replace(txtTempLuftAus.Text, ",", "."))))
+							GeraetSammeln(WL(T1), VolumenstromL_Ist, VolumenstromW, DruckVer_W, DruckVer_L, CSng(Zahl(txtTempLuftAus.Text)))
 						Else
-							Leistung = CSng(CSng(Val(Replace(txtVorgabenLeistung.Text, ",", "."))) * 3600 / VolumenstromL_Soll / 1.2)
+							Leistung = CSng(CSng(Zahl(txtVorgabenLeistung.Text)) * 3600 / VolumenstromL_Soll / 1.2)
 							VolumenstromW = CSng(VolumenstromL_Soll * Leistung * 1.08 / temp_W / 3.6 / 1.032)		'Dichte Wasser
 							DruckVer_W = CSng(VolumenstromW ^ WL(T1).C_Wasser_Exponent / WL(T1).C_Wasser)
-							If CDbl(Val(Replace(txtTempWasserAus.Text, ",", "."))) > CSng(Val(Replace(txtTempLuftEin.Text, ",", "."))) + Leistung Then
-								GeraetSammeln(WL(T1), DiffTemperatur_W, VolumenstromW, DruckVer_W, DruckVer_L, CSng(Val(Replace(txtTempLuftEin.Text, ",", "."))) + Leistung)
+							If Zahl(txtTempWasserAus.Text) > CSng(Zahl(txtTempLuftEin.Text)) + Leistung Then
+								GeraetSammeln(WL(T1), DiffTemperatur_W, VolumenstromW, DruckVer_W, DruckVer_L, CSng(Zahl(txtTempLuftEin.Text)) + Leistung)
 							End If
 						End If ' Bei Vorgabe eines Wertes =0
 					End If ' Druckverlust Luft
@@ -1074,13 +1073,20 @@ DatenOK:
 							' mass flow goes and the phase count where the water pressure loss
 							' goes, so fields 4 and 5 of an EL record are V and phases.
 							GeraetSammeln(EL(T1), VolumenstromL_Ist, EL(T1).Spannung, EL(T1).Phasen, DruckVer_L,
-							 CSng(Leistung + CDbl(Val(Replace(txtTempLuftEin.Text, ",", ".")))))
+							 CSng(Leistung + Zahl(txtTempLuftEin.Text)))
 						End If
 					End If ' Druckverlust Luft
 				End If ' Geschwindigkeit der Luft, Tabelle kleine Messbohrung
 			Next ' Gerätetyp ausgewählt ------------------------------------------------
 		End If
 	End Sub
+	''' <summary>
+	''' Reads a box's text with its comma, the only separator the input filter lets in, as the
+	''' decimal point under every culture. A box holding only commas reads as 0.
+	''' </summary>
+	Private Function Zahl(ByVal Text As String) As Double
+		Return Val(Replace(Text, ",", "."))
+	End Function
 	Private Sub GeraetSammeln(ByVal Geraet As Object, ByVal Leistung As Single, ByVal Wassermasse As Single, ByVal Druckverlust_W As Single, ByVal Druckverlust_L As Single, ByVal L_Aus As Single)
 		' Geraet is read by member name at run time, so any structure with Typ and Groesse fits.
 		' EL_Daten has no Breite or Hoehe and must take this first branch. Under "Alle", a WT_TVJ
@@ -1130,7 +1136,7 @@ DatenOK:
 			If txtVorgabenLeistung.Text = "" Then
 				txtTempLuftAus.Visible = True
 			Else
-				If Val(Replace(txtVorgabenLeistung.Text, ",", ".")) = 0 Then
+				If Zahl(txtVorgabenLeistung.Text) = 0 Then
 					txtTempLuftAus.Visible = True
 				Else
 					txtTempLuftAus.Visible = False
@@ -1279,7 +1285,7 @@ DatenOK:
 					lblTempWasserAus.Visible = True
 					txtTempWasserEin.Visible = True
 					lblTempWasserEin.Visible = True
-					If CDbl(Val(Replace(txtVorgabenLeistung.Text, ",", "."))) > 0 Then
+					If Zahl(txtVorgabenLeistung.Text) > 0 Then
 						txtTempLuftAus.Visible = False
 					Else
 						txtTempLuftAus.Visible = True
