@@ -42,7 +42,7 @@ Public Class Lufterhitzer
 	''' for WT(TVZ), WT(TVJ/TVT/EN) and WL, row 20 the one for EL, and rows 3 to 19 hold labels.
 	''' </summary>
 	Dim Sprache(20, 2) As String
-	Dim Deutsch As Short
+	Dim Sprachspalte As Short
 	''' <summary>
 	''' First 10 characters of the previously selected row.
 	''' </summary>
@@ -51,12 +51,11 @@ Public Class Lufterhitzer
 		' The culture name is searched for "DE" before "FR", anywhere in the name. For example,
 		' "de-CH" gives column 0, "fr-BE" column 2, and all others column 1.
 		If System.Globalization.CultureInfo.CurrentCulture.Name.ToUpper.IndexOf("DE") > -1 Then ' Deutsch
-			' Deutsch is the column index into Sprache, not a flag.
-			Deutsch = 0
+			Sprachspalte = 0
 		ElseIf System.Globalization.CultureInfo.CurrentCulture.Name.ToUpper.IndexOf("FR") > -1 Then ' Französisch
-			Deutsch = 2
+			Sprachspalte = 2
 		Else ' Englisch
-			Deutsch = 1
+			Sprachspalte = 1
 		End If
 		Sprache(0, 0) = "Rechteckiger PWW-Lufterhitzer zur Nacherwärmung des Luftstromes, beidseitig mit jeweils 4 Flansch-Eckbohrungen, zum Einbau in rechteckige Luftleitungen, passend zu den FENTARIO Volumenstrom-Regelgeräten Serie TVZ. Rahmen aus verzinktem Stahlblech, Kupferrohre und Aluminium-Lamellen."
 		Sprache(0, 1) = "Rectangular reheat coil for reheating air flow, both ends with flanges and 4 corner drillings, for installation into rectangular ducts, to match FENTARIO air terminal units type TVZ. Frame in galvanized sheet steel, copper tubes and aluminium fins."
@@ -139,30 +138,30 @@ Public Class Lufterhitzer
 		Sprache(19, 1) = "Input"
 		Sprache(19, 2) = "Entrée de données"
 
-		grpVorgaben.Text = Sprache(19, Deutsch)
+		grpVorgaben.Text = Sprache(19, Sprachspalte)
 
-		Me.Text = "FENTARIO " & Sprache(18, Deutsch)
-		lblTempLuftAus.Text = Sprache(13, Deutsch) & "(ta)"
-		lblTempWasserEin.Text = Sprache(12, Deutsch) & "(tv)"
-		lblTempWasserAus.Text = Sprache(13, Deutsch) & "(tr)"
-		lblTempLuftEin.Text = Sprache(12, Deutsch) & "(te)"
+		Me.Text = "FENTARIO " & Sprache(18, Sprachspalte)
+		lblTempLuftAus.Text = Sprache(13, Sprachspalte) & "(ta)"
+		lblTempWasserEin.Text = Sprache(12, Sprachspalte) & "(tv)"
+		lblTempWasserAus.Text = Sprache(13, Sprachspalte) & "(tr)"
+		lblTempLuftEin.Text = Sprache(12, Sprachspalte) & "(te)"
 
-		lblTyp.Text = Sprache(4, Deutsch)
-		lblVolumentrom.Text = Sprache(14, Deutsch)
-		lblVorgabenDruckverlust.Text = Sprache(9, Deutsch)
-		lblLeistung.Text = Sprache(7, Deutsch)
-		grpTemp.Text = Sprache(15, Deutsch) & "(°C)"
-		grpErgebnis.Text = Sprache(16, Deutsch)
-		grpTempLuft.Text = Sprache(11, Deutsch)
+		lblTyp.Text = Sprache(4, Sprachspalte)
+		lblVolumentrom.Text = Sprache(14, Sprachspalte)
+		lblVorgabenDruckverlust.Text = Sprache(9, Sprachspalte)
+		lblLeistung.Text = Sprache(7, Sprachspalte)
+		grpTemp.Text = Sprache(15, Sprachspalte) & "(°C)"
+		grpErgebnis.Text = Sprache(16, Sprachspalte)
+		grpTempLuft.Text = Sprache(11, Sprachspalte)
 
 
-		grpTempWasser.Text = Sprache(10, Deutsch)
+		grpTempWasser.Text = Sprache(10, Sprachspalte)
 		' Space pads each header part to the width of the German template, so the columns line up
 		' with the Courier New list rows. Space throws on a negative count, so a translated label
 		' must not be longer than its template part.
-		lblErgebnisTitel.Text = Sprache(4, Deutsch) & Space("Typ     ".Length - Sprache(4, Deutsch).Length)
-		lblErgebnisTitel.Text = lblErgebnisTitel.Text & Sprache(5, Deutsch) & "/" & Sprache(6, Deutsch) & Space("Größe/Fläche           ".Length - Sprache(5, Deutsch).Length - Sprache(6, Deutsch).Length - 1) & "Qt kW   H2O kg/h kPa "
-		lblErgebnisTitel.Text = lblErgebnisTitel.Text & Sprache(11, Deutsch) & Space("Luft ".Length - Sprache(11, Deutsch).Length) & " Pa  ta °C"
+		lblErgebnisTitel.Text = Sprache(4, Sprachspalte) & Space("Typ     ".Length - Sprache(4, Sprachspalte).Length)
+		lblErgebnisTitel.Text = lblErgebnisTitel.Text & Sprache(5, Sprachspalte) & "/" & Sprache(6, Sprachspalte) & Space("Größe/Fläche           ".Length - Sprache(5, Sprachspalte).Length - Sprache(6, Sprachspalte).Length - 1) & "Qt kW   H2O kg/h kPa "
+		lblErgebnisTitel.Text = lblErgebnisTitel.Text & Sprache(11, Sprachspalte) & Space("Luft ".Length - Sprache(11, Sprachspalte).Length) & " Pa  ta °C"
 
 		WT_TVZ(0).Typ = "WT"
 		WT_TVZ(0).Groesse = "125"
@@ -1121,7 +1120,7 @@ DatenOK:
 				' listed.
 				If "0123456789,".IndexOf(NeuerText.Substring(D1, 1)) > -1 Then
 				Else
-					MsgBox(Sprache(17, Deutsch), MsgBoxStyle.Critical, "")
+					MsgBox(Sprache(17, Sprachspalte), MsgBoxStyle.Critical, "")
 					NeuerText = NeuerText.Substring(0, NeuerText.Length - 1)
 					Exit Sub
 				End If
@@ -1177,9 +1176,9 @@ DatenOK:
 		Textaenderung("")
 		Select Case cbTyp.Text
 			Case "WL"
-				lblErgebnisTitel.Text = Sprache(4, Deutsch) & Space("Typ     ".Length - Sprache(4, Deutsch).Length)
-				lblErgebnisTitel.Text = lblErgebnisTitel.Text & Sprache(5, Deutsch) & "/" & Sprache(6, Deutsch) & Space("Größe/Fläche           ".Length - Sprache(5, Deutsch).Length - Sprache(6, Deutsch).Length - 1) & "Qt kW   H2O kg/h kPa "
-				lblErgebnisTitel.Text = lblErgebnisTitel.Text & Sprache(11, Deutsch) & Space("Luft ".Length - Sprache(11, Deutsch).Length) & " Pa  ta °C"
+				lblErgebnisTitel.Text = Sprache(4, Sprachspalte) & Space("Typ     ".Length - Sprache(4, Sprachspalte).Length)
+				lblErgebnisTitel.Text = lblErgebnisTitel.Text & Sprache(5, Sprachspalte) & "/" & Sprache(6, Sprachspalte) & Space("Größe/Fläche           ".Length - Sprache(5, Sprachspalte).Length - Sprache(6, Sprachspalte).Length - 1) & "Qt kW   H2O kg/h kPa "
+				lblErgebnisTitel.Text = lblErgebnisTitel.Text & Sprache(11, Sprachspalte) & Space("Luft ".Length - Sprache(11, Sprachspalte).Length) & " Pa  ta °C"
 				txtTempWasserAus.Visible = True
 				txtTempWasserEin.Visible = True
 				lblTempWasserAus.Visible = True
@@ -1189,12 +1188,12 @@ DatenOK:
 				pbWL.Visible = True
 				pbWT.Visible = False
 			Case "EL"
-				lblErgebnisTitel.Text = Sprache(4, Deutsch) & Space("Typ     ".Length - Sprache(4, Deutsch).Length)
+				lblErgebnisTitel.Text = Sprache(4, Sprachspalte) & Space("Typ     ".Length - Sprache(4, Sprachspalte).Length)
 				' The electric header drops the area and water columns and labels the reused
 				' fields VAC and ph.
-				lblErgebnisTitel.Text = lblErgebnisTitel.Text & Sprache(5, Deutsch) & "        " & _
-								 Space("                       ".Length - Sprache(5, Deutsch).Length - Sprache(6, Deutsch).Length - 1) & "Qt kW   VAC      ph. "
-				lblErgebnisTitel.Text = lblErgebnisTitel.Text & Sprache(11, Deutsch) & Space("Luft ".Length - Sprache(11, Deutsch).Length) & " Pa  ta °C"
+				lblErgebnisTitel.Text = lblErgebnisTitel.Text & Sprache(5, Sprachspalte) & "        " & _
+								 Space("                       ".Length - Sprache(5, Sprachspalte).Length - Sprache(6, Sprachspalte).Length - 1) & "Qt kW   VAC      ph. "
+				lblErgebnisTitel.Text = lblErgebnisTitel.Text & Sprache(11, Sprachspalte) & Space("Luft ".Length - Sprache(11, Sprachspalte).Length) & " Pa  ta °C"
 				txtTempWasserAus.Visible = False
 				txtTempWasserEin.Visible = False
 				lblTempWasserAus.Visible = False
@@ -1204,9 +1203,9 @@ DatenOK:
 				pbWL.Visible = False
 				pbWT.Visible = False
 			Case Else
-				lblErgebnisTitel.Text = Sprache(4, Deutsch) & Space("Typ     ".Length - Sprache(4, Deutsch).Length)
-				lblErgebnisTitel.Text = lblErgebnisTitel.Text & Sprache(5, Deutsch) & "/" & Sprache(6, Deutsch) & Space("Größe/Fläche           ".Length - Sprache(5, Deutsch).Length - Sprache(6, Deutsch).Length - 1) & "Qt kW   H2O kg/h kPa "
-				lblErgebnisTitel.Text = lblErgebnisTitel.Text & Sprache(11, Deutsch) & Space("Luft ".Length - Sprache(11, Deutsch).Length) & " Pa  ta °C"
+				lblErgebnisTitel.Text = Sprache(4, Sprachspalte) & Space("Typ     ".Length - Sprache(4, Sprachspalte).Length)
+				lblErgebnisTitel.Text = lblErgebnisTitel.Text & Sprache(5, Sprachspalte) & "/" & Sprache(6, Sprachspalte) & Space("Größe/Fläche           ".Length - Sprache(5, Sprachspalte).Length - Sprache(6, Sprachspalte).Length - 1) & "Qt kW   H2O kg/h kPa "
+				lblErgebnisTitel.Text = lblErgebnisTitel.Text & Sprache(11, Sprachspalte) & Space("Luft ".Length - Sprache(11, Sprachspalte).Length) & " Pa  ta °C"
 				txtTempWasserAus.Visible = True
 				txtTempWasserEin.Visible = True
 				lblTempWasserAus.Visible = True
@@ -1252,11 +1251,11 @@ DatenOK:
 			Select Case Ergebnisliste(ErgebnisTabelle.SelectedIndex).Substring(0, 2)
 				Case "EL"
 
-					lblErgebnisTitel.Text = Sprache(4, Deutsch) & Space("Typ     ".Length - Sprache(4, Deutsch).Length)
-					lblErgebnisTitel.Text = lblErgebnisTitel.Text & Sprache(5, Deutsch) & "        " & _
-							 Space("                       ".Length - Sprache(5, Deutsch).Length - Sprache(6, Deutsch).Length - 1) & "Qt kW   VAC      ph. "
-					lblErgebnisTitel.Text = lblErgebnisTitel.Text & Sprache(11, Deutsch) & Space("Luft ".Length - Sprache(11, Deutsch).Length) & " Pa  ta °C"
-					txtErgebnisBeschreibung.Text = Sprache(20, Deutsch)
+					lblErgebnisTitel.Text = Sprache(4, Sprachspalte) & Space("Typ     ".Length - Sprache(4, Sprachspalte).Length)
+					lblErgebnisTitel.Text = lblErgebnisTitel.Text & Sprache(5, Sprachspalte) & "        " & _
+							 Space("                       ".Length - Sprache(5, Sprachspalte).Length - Sprache(6, Sprachspalte).Length - 1) & "Qt kW   VAC      ph. "
+					lblErgebnisTitel.Text = lblErgebnisTitel.Text & Sprache(11, Sprachspalte) & Space("Luft ".Length - Sprache(11, Sprachspalte).Length) & " Pa  ta °C"
+					txtErgebnisBeschreibung.Text = Sprache(20, Sprachspalte)
 					grpTempWasser.Visible = False
 					txtTempWasserAus.Visible = False
 					txtTempWasserEin.Visible = False
@@ -1267,19 +1266,19 @@ DatenOK:
 					pbWL.Visible = False
 					pbWT.Visible = False
 					txtErgebnisBeschreibung.Text = txtErgebnisBeschreibung.Text & Environment.NewLine
-					txtErgebnisBeschreibung.Text = txtErgebnisBeschreibung.Text & Sprache(3, Deutsch) & ": " & "FENTARIO" & Environment.NewLine
-					txtErgebnisBeschreibung.Text = txtErgebnisBeschreibung.Text & Sprache(4, Deutsch) & ": " & Produkt(0) & "  " & Sprache(5, Deutsch) & ": " & Produkt(1) & Environment.NewLine
+					txtErgebnisBeschreibung.Text = txtErgebnisBeschreibung.Text & Sprache(3, Sprachspalte) & ": " & "FENTARIO" & Environment.NewLine
+					txtErgebnisBeschreibung.Text = txtErgebnisBeschreibung.Text & Sprache(4, Sprachspalte) & ": " & Produkt(0) & "  " & Sprache(5, Sprachspalte) & ": " & Produkt(1) & Environment.NewLine
 					' For EL records, fields 4 and 5 hold voltage and phases.
-					txtErgebnisBeschreibung.Text = txtErgebnisBeschreibung.Text & Sprache(7, Deutsch) & ": " & Produkt(3) & " kW (" & Produkt(4) & " V AC/ " _
-			 & Produkt(5) & "ph., " & Sprache(11, Deutsch) & " " & txtTempLuftEin.Text & "/" & Produkt(7) & "°C)" & Environment.NewLine
+					txtErgebnisBeschreibung.Text = txtErgebnisBeschreibung.Text & Sprache(7, Sprachspalte) & ": " & Produkt(3) & " kW (" & Produkt(4) & " V AC/ " _
+			 & Produkt(5) & "ph., " & Sprache(11, Sprachspalte) & " " & txtTempLuftEin.Text & "/" & Produkt(7) & "°C)" & Environment.NewLine
 
-					txtErgebnisBeschreibung.Text = txtErgebnisBeschreibung.Text & Sprache(11, Deutsch) & " " & Sprache(9, Deutsch) & ": " _
+					txtErgebnisBeschreibung.Text = txtErgebnisBeschreibung.Text & Sprache(11, Sprachspalte) & " " & Sprache(9, Sprachspalte) & ": " _
 			& Produkt(6) & " Pa(" & txtVolumenstrom.Text & " m³/h)" & Environment.NewLine
 
 				Case Else
-					lblErgebnisTitel.Text = Sprache(4, Deutsch) & Space("Typ     ".Length - Sprache(4, Deutsch).Length)
-					lblErgebnisTitel.Text = lblErgebnisTitel.Text & Sprache(5, Deutsch) & "/" & Sprache(6, Deutsch) & Space("Größe/Fläche           ".Length - Sprache(5, Deutsch).Length - Sprache(6, Deutsch).Length - 1) & "Qt kW   H2O kg/h kPa "
-					lblErgebnisTitel.Text = lblErgebnisTitel.Text & Sprache(11, Deutsch) & Space("Luft ".Length - Sprache(11, Deutsch).Length) & " Pa  ta °C"
+					lblErgebnisTitel.Text = Sprache(4, Sprachspalte) & Space("Typ     ".Length - Sprache(4, Sprachspalte).Length)
+					lblErgebnisTitel.Text = lblErgebnisTitel.Text & Sprache(5, Sprachspalte) & "/" & Sprache(6, Sprachspalte) & Space("Größe/Fläche           ".Length - Sprache(5, Sprachspalte).Length - Sprache(6, Sprachspalte).Length - 1) & "Qt kW   H2O kg/h kPa "
+					lblErgebnisTitel.Text = lblErgebnisTitel.Text & Sprache(11, Sprachspalte) & Space("Luft ".Length - Sprache(11, Sprachspalte).Length) & " Pa  ta °C"
 					grpTempWasser.Visible = True
 					txtTempWasserAus.Visible = True
 					lblTempWasserAus.Visible = True
@@ -1297,31 +1296,31 @@ DatenOK:
 						pbEL.Visible = False
 						pbWL.Visible = False
 						pbWT.Visible = True
-						txtErgebnisBeschreibung.Text = Sprache(1, Deutsch)
+						txtErgebnisBeschreibung.Text = Sprache(1, Sprachspalte)
 					ElseIf Ergebnisliste(ErgebnisTabelle.SelectedIndex).Substring(0, 2) = "WL" Then
 						pbEL.Visible = False
 						pbWL.Visible = True
 						pbWT.Visible = False
-						txtErgebnisBeschreibung.Text = Sprache(2, Deutsch)
+						txtErgebnisBeschreibung.Text = Sprache(2, Sprachspalte)
 					Else
 						pbEL.Visible = False
 						pbWL.Visible = False
 						pbWT.Visible = True
-						txtErgebnisBeschreibung.Text = Sprache(0, Deutsch)
+						txtErgebnisBeschreibung.Text = Sprache(0, Sprachspalte)
 					End If
 					txtErgebnisBeschreibung.Text = txtErgebnisBeschreibung.Text & Environment.NewLine
-					txtErgebnisBeschreibung.Text = txtErgebnisBeschreibung.Text & Sprache(3, Deutsch) & ": " & "FENTARIO" & Environment.NewLine
+					txtErgebnisBeschreibung.Text = txtErgebnisBeschreibung.Text & Sprache(3, Sprachspalte) & ": " & "FENTARIO" & Environment.NewLine
 
-					txtErgebnisBeschreibung.Text = txtErgebnisBeschreibung.Text & Sprache(4, Deutsch) & ": " & Produkt(0) & "  " & Sprache(5, Deutsch) & ": " & Produkt(1) & Environment.NewLine
+					txtErgebnisBeschreibung.Text = txtErgebnisBeschreibung.Text & Sprache(4, Sprachspalte) & ": " & Produkt(0) & "  " & Sprache(5, Sprachspalte) & ": " & Produkt(1) & Environment.NewLine
 					' Round coils carry no rectangular dimensions, so they get no area line.
 					If Ergebnisliste(ErgebnisTabelle.SelectedIndex).Substring(0, 2) = "WL" Then
 					Else
-						txtErgebnisBeschreibung.Text = txtErgebnisBeschreibung.Text & Sprache(6, Deutsch) & ": " & Produkt(2) & " mm" & Environment.NewLine
+						txtErgebnisBeschreibung.Text = txtErgebnisBeschreibung.Text & Sprache(6, Sprachspalte) & ": " & Produkt(2) & " mm" & Environment.NewLine
 					End If
-					txtErgebnisBeschreibung.Text = txtErgebnisBeschreibung.Text & Sprache(7, Deutsch) & ": " & Produkt(3) & " kW (" & Sprache(10, Deutsch) & " " & txtTempWasserEin.Text & "/" & txtTempWasserAus.Text & "°C, " & Sprache(11, Deutsch) & " " & txtTempLuftEin.Text & "/" & Produkt(7) & "°C)" & Environment.NewLine
-					txtErgebnisBeschreibung.Text = txtErgebnisBeschreibung.Text & Sprache(10, Deutsch) & " " & Sprache(8, Deutsch) & ": " & Produkt(4) & " kg/h   " & Sprache(9, Deutsch) & ": " & Produkt(5) & " kPa" & Environment.NewLine
+					txtErgebnisBeschreibung.Text = txtErgebnisBeschreibung.Text & Sprache(7, Sprachspalte) & ": " & Produkt(3) & " kW (" & Sprache(10, Sprachspalte) & " " & txtTempWasserEin.Text & "/" & txtTempWasserAus.Text & "°C, " & Sprache(11, Sprachspalte) & " " & txtTempLuftEin.Text & "/" & Produkt(7) & "°C)" & Environment.NewLine
+					txtErgebnisBeschreibung.Text = txtErgebnisBeschreibung.Text & Sprache(10, Sprachspalte) & " " & Sprache(8, Sprachspalte) & ": " & Produkt(4) & " kg/h   " & Sprache(9, Sprachspalte) & ": " & Produkt(5) & " kPa" & Environment.NewLine
 
-					txtErgebnisBeschreibung.Text = txtErgebnisBeschreibung.Text & Sprache(11, Deutsch) & " " & Sprache(9, Deutsch) & ": " _
+					txtErgebnisBeschreibung.Text = txtErgebnisBeschreibung.Text & Sprache(11, Sprachspalte) & " " & Sprache(9, Sprachspalte) & ": " _
 			& Produkt(6) & " Pa(" & txtVolumenstrom.Text & " m³/h)" & Environment.NewLine
 			End Select
 			bKopieren.Visible = True
