@@ -883,7 +883,6 @@ Public Class Lufterhitzer
 		Dim DruckVer_L As Single
 		Dim GeschW As Single 'Wassergeschwindigkeit
 		Dim VolumenstromW As Single
-		Dim Ausgabetext As String
 		Dim VolumenstromL_Soll As Long
 		Dim VolumenstromL_Ist As Single
 		Dim DiffTemperatur_W As Single
@@ -891,15 +890,14 @@ Public Class Lufterhitzer
 		Dim DruckVerlustLuft_Soll As Short
 		Dim Leistung As Single
 
-		Ausgabetext = ""
 		' An empty field ends the search with no rows. Every check jumps to the single Exit Sub
-		' placed inside the last If; Ausgabetext serves here only as the "" to compare against.
-		If Ausgabetext = txtVolumenstrom.Text Or Ausgabetext = txtVorgabenLeistung.Text Then GoTo DatenOK
-		If Ausgabetext = txtVorgabenDruckverlust.Text Then GoTo DatenOK
-		If Ausgabetext = txtTempWasserEin.Text Then GoTo DatenOK
-		If Ausgabetext = txtTempWasserAus.Text Then GoTo DatenOK
-		If Ausgabetext = txtTempLuftEin.Text Then GoTo DatenOK
-		If Ausgabetext = txtTempLuftAus.Text Then
+		' placed inside the last If.
+		If txtVolumenstrom.Text = "" Or txtVorgabenLeistung.Text = "" Then GoTo DatenOK
+		If txtVorgabenDruckverlust.Text = "" Then GoTo DatenOK
+		If txtTempWasserEin.Text = "" Then GoTo DatenOK
+		If txtTempWasserAus.Text = "" Then GoTo DatenOK
+		If txtTempLuftEin.Text = "" Then GoTo DatenOK
+		If txtTempLuftAus.Text = "" Then
 DatenOK:
 			Exit Sub
 		End If
