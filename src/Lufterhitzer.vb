@@ -881,14 +881,14 @@ Public Class Lufterhitzer
 	Private Sub Suchen()
 		Dim DruckVer_W As Single
 		Dim DruckVer_L As Single
-		Dim GeschW As Single 'Wassergeschwindigkeit
+		Dim GeschL As Single 'Luftgeschwindigkeit
 		Dim VolumenstromW As Single
 		Dim VolumenstromL_Soll As Long
-		Dim VolumenstromL_Ist As Single
-		Dim DiffTemperatur_W As Single
+		Dim Leistung_Ist As Single
+		Dim Leistung_Soll As Single
 		Dim DiffTemperatur_L As Single
 		Dim DruckVerlustLuft_Soll As Short
-		Dim Leistung As Single
+		Dim DiffTemperatur_L_Leistung As Single
 
 		' An empty field ends the search with no rows. Every check jumps to the single Exit Sub
 		' placed inside the last If.
@@ -904,9 +904,9 @@ DatenOK:
 		' The pressure box holds at most 3 characters, so CShort cannot overflow. Zahl reads the
 		' boxes under every culture.
 		VolumenstromL_Soll = CLng(Zahl(txtVolumenstrom.Text))
-		' DiffTemperatur_W is filled from the capacity box and holds the kW target. A value of 0
-		' makes the air outlet temperature the target instead.
-		DiffTemperatur_W = CSng(Zahl(txtVorgabenLeistung.Text))
+		' Leistung_Soll is the kW target from the capacity box. A value of 0 makes the air outlet
+		' temperature the target instead.
+		Leistung_Soll = CSng(Zahl(txtVorgabenLeistung.Text))
 		DruckVerlustLuft_Soll = CShort(Zahl(txtVorgabenDruckverlust.Text))
 		If CSng(Zahl(txtTempWasserEin.Text)) < CSng(Zahl(txtTempWasserAus.Text)) Then
 			Exit Sub
@@ -924,12 +924,12 @@ DatenOK:
 		' Heizleistung ist durch Volumenstrom durch C-Wert vorgegeben
 		' Temperatur, Druckverlust beim Gerät vorgegeben
 		' gesucht ist also die Temperaturdifferenz
-		Dim temp_W As Single = CSng(Zahl(txtTempWasserEin.Text)) - CSng(Zahl(txtTempWasserAus.Text))
+		Dim DiffTemperatur_W As Single = CSng(Zahl(txtTempWasserEin.Text)) - CSng(Zahl(txtTempWasserAus.Text))
 		' Only a positive air rise with a positive water drop gets through. Equal temperatures on
 		' either side end the search.
-		If DiffTemperatur_L > 0 And temp_W < 0 Then Exit Sub
-		If DiffTemperatur_L < 0 And temp_W > 0 Then Exit Sub
-		If DiffTemperatur_L = 0 Or temp_W = 0 Then Exit Sub
+		If DiffTemperatur_L > 0 And DiffTemperatur_W < 0 Then Exit Sub
+		If DiffTemperatur_L < 0 And DiffTemperatur_W > 0 Then Exit Sub
+		If DiffTemperatur_L = 0 Or DiffTemperatur_W = 0 Then Exit Sub
 		If DiffTemperatur_L > 0 Then
 			' Both air temperatures must stay below the water return temperature.
 			If Zahl(txtTempLuftAus.Text) < Zahl(txtTempWasserAus.Text) And Zahl(txtTempLuftEin.Text) < Zahl(txtTempWasserAus.Text) Then
@@ -946,39 +946,39 @@ DatenOK:
 			For T1 = 0 To UBound(WT_TVZ) - 1
 				' Face velocity in m/s from m³/h and m². 1000 m³/h through TVZ 125 (0.030096 m²)
 				' is 9.2 m/s, so the 6 m/s limit below rejects it.
-				GeschW = CSng(VolumenstromL_Soll / 3600 / WT_TVZ(T1).Flaeche) ' So als ob alle Anschlußbohrungen durchströmt
-				If GeschW <= 6 And GeschW >= 0.45 Then
+				GeschL = CSng(VolumenstromL_Soll / 3600 / WT_TVZ(T1).Flaeche) ' So als ob alle Anschlußbohrungen durchströmt
+				If GeschL <= 6 And GeschL >= 0.45 Then
 					' Air pressure drop in Pa, with 1.2 as the air density. TVZ 200 at 1000 m³/h
 					' gives 2.99^1.7 × 13 × 0.6 ≈ 50 Pa, within the default 170 Pa.
-					DruckVer_L = CSng(GeschW ^ WT_TVZ(T1).C_Luft_Exponent * WT_TVZ(T1).C_Luft * 1.2 / 2)
+					DruckVer_L = CSng(GeschL ^ WT_TVZ(T1).C_Luft_Exponent * WT_TVZ(T1).C_Luft * 1.2 / 2)
 					' Zweimal 1/2 Luft damit nur bis kleiner Messbohrung vorgewärmt
 					If DruckVer_L <= DruckVerlustLuft_Soll Then
 						'Wenn Vorgabe mit Luftdruckverlust, dann umgekehrt vorgehen und Temperatur anpassen
-						' Erst VolumenstromL_Ist, dann DiffTemperatur_L , dann Volumenstrom_Wasser, dann Druckverlust
-						VolumenstromL_Ist = CSng(VolumenstromL_Soll * DiffTemperatur_L * 1.2 / 3600) 'In KW
+						' Erst Leistung_Ist, dann DiffTemperatur_L , dann Volumenstrom_Wasser, dann Druckverlust
+						Leistung_Ist = CSng(VolumenstromL_Soll * DiffTemperatur_L * 1.2 / 3600) 'In KW
 						' Water mass flow in kg/h. Example: 1000 m³/h, 10 K air rise, 60/40 water
 						' gives 1000 × 10 × 1.08 / 20 / 3.6 / 1.032 ≈ 145 kg/h.
-						VolumenstromW = CSng(VolumenstromL_Soll * DiffTemperatur_L * 1.08 / temp_W / 3.6 / 1.032) 'Dichte Wasser
+						VolumenstromW = CSng(VolumenstromL_Soll * DiffTemperatur_L * 1.08 / DiffTemperatur_W / 3.6 / 1.032) 'Dichte Wasser
 						' Water-side loss in kPa. 145 kg/h through TVZ size 200 (C_Wasser 1.71)
 						' gives about 0.21 kPa.
 						DruckVer_W = CSng(WT_TVZ(T1).C_Wasser * VolumenstromW ^ 1.887 / 100000)
-						If DiffTemperatur_W = 0 Then ' wenn KW Vorgabe = 0
+						If Leistung_Soll = 0 Then ' wenn KW Vorgabe = 0
 							' Temperatur am Ausgang weil mit Leistung=0 ist ein Rechnen unmöglich, deshalb Temp. gegeben und KW gesucht
 							' Temperatur am Ausgang einsetzen. Sonst liegt die Leistung wegen variabler Temperatur-Differenz nicht richtig auf Vorgabe
-							GeraetSammeln(WT_TVZ(T1), VolumenstromL_Ist, VolumenstromW, DruckVer_W, DruckVer_L, CSng(Zahl(txtTempLuftAus.Text)))
+							GeraetSammeln(WT_TVZ(T1), Leistung_Ist, VolumenstromW, DruckVer_W, DruckVer_L, CSng(Zahl(txtTempLuftAus.Text)))
 						Else
 							' Converts the kW target into an air temperature rise in K, which then
 							' takes the place of DiffTemperatur_L in the water flow formula: 3 kW
 							' at 1000 m³/h gives 9 K.
-							Leistung = CSng(DiffTemperatur_W * 3600 / VolumenstromL_Soll / 1.2)
-							VolumenstromW = CSng(VolumenstromL_Soll * Leistung * 1.08 / temp_W / 3.6 / 1.032)		'Dichte Wasser
+							DiffTemperatur_L_Leistung = CSng(Leistung_Soll * 3600 / VolumenstromL_Soll / 1.2)
+							VolumenstromW = CSng(VolumenstromL_Soll * DiffTemperatur_L_Leistung * 1.08 / DiffTemperatur_W / 3.6 / 1.032)		'Dichte Wasser
 							DruckVer_W = CSng(WT_TVZ(T1).C_Wasser * VolumenstromW ^ 1.887 / 100000)
 							' A size is only listed when the water return stays above the
 							' resulting air outlet temperature.
-							If Zahl(txtTempWasserAus.Text) > CSng(Zahl(txtTempLuftEin.Text)) + Leistung Then
+							If Zahl(txtTempWasserAus.Text) > CSng(Zahl(txtTempLuftEin.Text)) + DiffTemperatur_L_Leistung Then
 								' The capacity reported is the requested kW for every size; only
 								' water flow, losses and outlet temperature differ between sizes.
-								GeraetSammeln(WT_TVZ(T1), DiffTemperatur_W, VolumenstromW, DruckVer_W, DruckVer_L, CSng(Zahl(txtTempLuftEin.Text)) + Leistung)
+								GeraetSammeln(WT_TVZ(T1), Leistung_Soll, VolumenstromW, DruckVer_W, DruckVer_L, CSng(Zahl(txtTempLuftEin.Text)) + DiffTemperatur_L_Leistung)
 							End If
 						End If ' Bei Vorgabe eines Wertes =0
 					End If ' Druckverlust Luft
@@ -987,26 +987,26 @@ DatenOK:
 		End If
 		If cbTyp.Text = "Alle" Or cbTyp.Text = "WT(TVJ/TVT/EN)" Then
 			For T1 = 0 To UBound(WT_TVJ)
-				GeschW = CSng(VolumenstromL_Soll / 3600 / WT_TVJ(T1).Flaeche) ' So als ob alle Anschlußbohrungen durchströmt
-				If GeschW <= 6 And GeschW >= 0.45 Then
-					DruckVer_L = CSng(GeschW ^ WT_TVJ(T1).C_Luft_Exponent * WT_TVJ(T1).C_Luft * 1.2 / 2)
+				GeschL = CSng(VolumenstromL_Soll / 3600 / WT_TVJ(T1).Flaeche) ' So als ob alle Anschlußbohrungen durchströmt
+				If GeschL <= 6 And GeschL >= 0.45 Then
+					DruckVer_L = CSng(GeschL ^ WT_TVJ(T1).C_Luft_Exponent * WT_TVJ(T1).C_Luft * 1.2 / 2)
 					' Zweimal 1/2 Luft damit nur bis kleiner Messbohrung vorgewärmt
 					If DruckVer_L <= DruckVerlustLuft_Soll Then
 						'Wenn Vorgabe mit Luftdruckverlust, dann umgekehrt vorgehen und Temperatur anpassen
-						' Erst VolumenstromL_Ist, dann DiffTemperatur_L , dann Volumenstrom_Wasser, dann Druckverlust
-						VolumenstromL_Ist = CSng(VolumenstromL_Soll * DiffTemperatur_L * 1.2 / 3600) 'In KW
-						VolumenstromW = CSng(VolumenstromL_Soll * DiffTemperatur_L * 1.08 / temp_W / 3.6 / 1.032) 'Dichte Wasser
+						' Erst Leistung_Ist, dann DiffTemperatur_L , dann Volumenstrom_Wasser, dann Druckverlust
+						Leistung_Ist = CSng(VolumenstromL_Soll * DiffTemperatur_L * 1.2 / 3600) 'In KW
+						VolumenstromW = CSng(VolumenstromL_Soll * DiffTemperatur_L * 1.08 / DiffTemperatur_W / 3.6 / 1.032) 'Dichte Wasser
 						DruckVer_W = CSng(WT_TVJ(T1).C_Wasser * VolumenstromW ^ 1.85 / 100000)
-						If DiffTemperatur_W = 0 Then ' wenn KW Vorgabe = 0
+						If Leistung_Soll = 0 Then ' wenn KW Vorgabe = 0
 							' Temperatur am Ausgang weil mit Leistung=0 ist ein Rechnen unmöglich, deshalb Temp. gegeben und KW gesucht
 							' Temperatur am Ausgang einsetzen. Sonst liegt die Leistung wegen variabler Temperatur-Differenz nicht richtig auf Vorgabe
-							GeraetSammeln(WT_TVJ(T1), VolumenstromL_Ist, VolumenstromW, DruckVer_W, DruckVer_L, CSng(Zahl(txtTempLuftAus.Text)))
+							GeraetSammeln(WT_TVJ(T1), Leistung_Ist, VolumenstromW, DruckVer_W, DruckVer_L, CSng(Zahl(txtTempLuftAus.Text)))
 						Else
-							Leistung = CSng(CSng(Zahl(txtVorgabenLeistung.Text)) * 3600 / VolumenstromL_Soll / 1.2)
-							VolumenstromW = CSng(VolumenstromL_Soll * Leistung * 1.08 / temp_W / 3.6 / 1.032)		'Dichte Wasser
+							DiffTemperatur_L_Leistung = CSng(Leistung_Soll * 3600 / VolumenstromL_Soll / 1.2)
+							VolumenstromW = CSng(VolumenstromL_Soll * DiffTemperatur_L_Leistung * 1.08 / DiffTemperatur_W / 3.6 / 1.032)		'Dichte Wasser
 							DruckVer_W = CSng(WT_TVJ(T1).C_Wasser * VolumenstromW ^ 1.85 / 100000)
-							If Zahl(txtTempWasserAus.Text) > CSng(Zahl(txtTempLuftEin.Text)) + Leistung Then
-								GeraetSammeln(WT_TVJ(T1), DiffTemperatur_W, VolumenstromW, DruckVer_W, DruckVer_L, CSng(Zahl(txtTempLuftEin.Text)) + Leistung)
+							If Zahl(txtTempWasserAus.Text) > CSng(Zahl(txtTempLuftEin.Text)) + DiffTemperatur_L_Leistung Then
+								GeraetSammeln(WT_TVJ(T1), Leistung_Soll, VolumenstromW, DruckVer_W, DruckVer_L, CSng(Zahl(txtTempLuftEin.Text)) + DiffTemperatur_L_Leistung)
 							End If
 						End If ' Bei Vorgabe eines Wertes =0
 					End If ' Druckverlust Luft
@@ -1015,29 +1015,29 @@ DatenOK:
 		End If
 		If cbTyp.Text = "Alle" Or cbTyp.Text = "WL" Then
 			For T1 = 0 To UBound(WL) - 1
-				GeschW = CSng(VolumenstromL_Soll / 3600 / WL(T1).Flaeche) ' So als ob alle Anschlußbohrungen durchströmt
+				GeschL = CSng(VolumenstromL_Soll / 3600 / WL(T1).Flaeche) ' So als ob alle Anschlußbohrungen durchströmt
 				' Round fittings need at least 1.5 m/s instead of 0.45.
-				If GeschW <= 6 And GeschW >= 1.5 Then
-					DruckVer_L = CSng(GeschW ^ WL(T1).C_Luft_Exponent * WL(T1).C_Luft * 1.2 / 2)
+				If GeschL <= 6 And GeschL >= 1.5 Then
+					DruckVer_L = CSng(GeschL ^ WL(T1).C_Luft_Exponent * WL(T1).C_Luft * 1.2 / 2)
 					' Zweimal 1/2 Luft damit nur bis kleiner Messbohrung vorgewärmt
 					If DruckVer_L <= DruckVerlustLuft_Soll Then
 						'Wenn Vorgabe mit Luftdruckverlust, dann umgekehrt vorgehen und Temperatur anpassen
-						' Erst VolumenstromL_Ist, dann DiffTemperatur_L , dann Volumenstrom_Wasser, dann Druckverlust
-						VolumenstromL_Ist = CSng(VolumenstromL_Soll * DiffTemperatur_L * 1.2 / 3600) 'In KW
-						VolumenstromW = CSng(VolumenstromL_Soll * DiffTemperatur_L * 1.08 / temp_W / 3.6 / 1.032) 'Dichte Wasser
+						' Erst Leistung_Ist, dann DiffTemperatur_L , dann Volumenstrom_Wasser, dann Druckverlust
+						Leistung_Ist = CSng(VolumenstromL_Soll * DiffTemperatur_L * 1.2 / 3600) 'In KW
+						VolumenstromW = CSng(VolumenstromL_Soll * DiffTemperatur_L * 1.08 / DiffTemperatur_W / 3.6 / 1.032) 'Dichte Wasser
 						' Round coils use a different law, where the coefficient divides: 145 kg/h
 						' through WL 250 gives 145^1.75 / 5375 ≈ 1.13 kPa.
 						DruckVer_W = CSng(VolumenstromW ^ WL(T1).C_Wasser_Exponent / WL(T1).C_Wasser)
-						If DiffTemperatur_W = 0 Then ' wenn KW Vorgabe = 0
+						If Leistung_Soll = 0 Then ' wenn KW Vorgabe = 0
 							' Temperatur am Ausgang weil mit Leistung=0 ist ein Rechnen unmöglich, deshalb Temp. gegeben und KW gesucht
 							' Temperatur am Ausgang einsetzen. Sonst liegt die Leistung wegen variabler Temperatur-Differenz nicht richtig auf Vorgabe
-							GeraetSammeln(WL(T1), VolumenstromL_Ist, VolumenstromW, DruckVer_W, DruckVer_L, CSng(Zahl(txtTempLuftAus.Text)))
+							GeraetSammeln(WL(T1), Leistung_Ist, VolumenstromW, DruckVer_W, DruckVer_L, CSng(Zahl(txtTempLuftAus.Text)))
 						Else
-							Leistung = CSng(CSng(Zahl(txtVorgabenLeistung.Text)) * 3600 / VolumenstromL_Soll / 1.2)
-							VolumenstromW = CSng(VolumenstromL_Soll * Leistung * 1.08 / temp_W / 3.6 / 1.032)		'Dichte Wasser
+							DiffTemperatur_L_Leistung = CSng(Leistung_Soll * 3600 / VolumenstromL_Soll / 1.2)
+							VolumenstromW = CSng(VolumenstromL_Soll * DiffTemperatur_L_Leistung * 1.08 / DiffTemperatur_W / 3.6 / 1.032)		'Dichte Wasser
 							DruckVer_W = CSng(VolumenstromW ^ WL(T1).C_Wasser_Exponent / WL(T1).C_Wasser)
-							If Zahl(txtTempWasserAus.Text) > CSng(Zahl(txtTempLuftEin.Text)) + Leistung Then
-								GeraetSammeln(WL(T1), DiffTemperatur_W, VolumenstromW, DruckVer_W, DruckVer_L, CSng(Zahl(txtTempLuftEin.Text)) + Leistung)
+							If Zahl(txtTempWasserAus.Text) > CSng(Zahl(txtTempLuftEin.Text)) + DiffTemperatur_L_Leistung Then
+								GeraetSammeln(WL(T1), Leistung_Soll, VolumenstromW, DruckVer_W, DruckVer_L, CSng(Zahl(txtTempLuftEin.Text)) + DiffTemperatur_L_Leistung)
 							End If
 						End If ' Bei Vorgabe eines Wertes =0
 					End If ' Druckverlust Luft
@@ -1046,31 +1046,29 @@ DatenOK:
 		End If
 		If cbTyp.Text = "Alle" Or cbTyp.Text = "EL" Then
 			For T1 = 0 To UBound(EL) - 1
-				GeschW = CSng(VolumenstromL_Soll / 3600 / EL(T1).Flaeche) ' So als ob alle Anschlußbohrungen durchströmt
-				If GeschW <= 6 And GeschW >= 1.5 Then
-					DruckVer_L = CSng(GeschW ^ EL(T1).C_Luft_Exponent * EL(T1).C_Luft * 1.2 / 2)
+				GeschL = CSng(VolumenstromL_Soll / 3600 / EL(T1).Flaeche) ' So als ob alle Anschlußbohrungen durchströmt
+				If GeschL <= 6 And GeschL >= 1.5 Then
+					DruckVer_L = CSng(GeschL ^ EL(T1).C_Luft_Exponent * EL(T1).C_Luft * 1.2 / 2)
 					' Zweimal 1/2 Luft damit nur bis kleiner Messbohrung vorgewärmt
 					If DruckVer_L <= DruckVerlustLuft_Soll Then
-						' Here Leistung is the air temperature rise in K, not kW: 3 kW at 1000
-						' m³/h gives 3 × 3600 / 1000 / 1.2 = 9 K.
-						Leistung = CSng(EL(T1).Leistung * 3600 / VolumenstromL_Soll / 1.2)
+						' The air temperature rise in K: 3 kW at 1000 m³/h gives 3 × 3600 / 1000 / 1.2 = 9 K.
+						DiffTemperatur_L_Leistung = CSng(EL(T1).Leistung * 3600 / VolumenstromL_Soll / 1.2)
 						' A rise above 24 K is capped and the capacity scaled down in proportion.
 						' Example: EL 200 (2.1 kW) at 200 m³/h gives 31.5 K, capped to 24 K, with
 						' 2.1 × 24 / 31.5 = 1.6 kW.
-						If Leistung > 24 Then
-							VolumenstromL_Ist = EL(T1).Leistung * 24 / Leistung
-							Leistung = 24
+						If DiffTemperatur_L_Leistung > 24 Then
+							Leistung_Ist = EL(T1).Leistung * 24 / DiffTemperatur_L_Leistung
+							DiffTemperatur_L_Leistung = 24
 						Else
-							VolumenstromL_Ist = EL(T1).Leistung
+							Leistung_Ist = EL(T1).Leistung
 						End If
-						' VolumenstromL_Ist holds kW here. With a capacity target of 0, every size
-						' that passes the air checks is listed.
-						If VolumenstromL_Ist >= DiffTemperatur_W Then
+						' With a capacity target of 0, every size that passes the air checks is listed.
+						If Leistung_Ist >= Leistung_Soll Then
 							' Electric rows reuse the water slots. Voltage goes where the water
 							' mass flow goes and the phase count where the water pressure loss
 							' goes, so fields 4 and 5 of an EL record are V and phases.
-							GeraetSammeln(EL(T1), VolumenstromL_Ist, EL(T1).Spannung, EL(T1).Phasen, DruckVer_L,
-							 CSng(Leistung + Zahl(txtTempLuftEin.Text)))
+							GeraetSammeln(EL(T1), Leistung_Ist, EL(T1).Spannung, EL(T1).Phasen, DruckVer_L,
+							 CSng(DiffTemperatur_L_Leistung + Zahl(txtTempLuftEin.Text)))
 						End If
 					End If ' Druckverlust Luft
 				End If ' Geschwindigkeit der Luft, Tabelle kleine Messbohrung
